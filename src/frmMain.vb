@@ -168,14 +168,14 @@ Public Class frmMain
                 ss = ss.Replace("http://www.galvodex.example/html/online", GetAppPath() & "data")
 
                 item = ListRes.Items.Add(s, img)
-                item.Tag = ss
+                item.Tag = dr("rid").ToString & "|" & ss & "|" & img
             End While
             dr.Close()
 
-            WBLink.Navigate(New Uri(ListRes.Items(0).Tag.ToString()))
-            WebLab.Navigate(New Uri(ListRes.Items(1).Tag.ToString()))
-            webPoint.Movie = ListRes.Items(2).Tag.ToString()
-            webDemo.Movie = ListRes.Items(3).Tag.ToString()
+            WBLink.Navigate(New Uri(Split(ListRes.Items(0).Tag.ToString(), "|")(1)))
+            WebLab.Navigate(New Uri(Split(ListRes.Items(1).Tag.ToString(), "|")(1)))
+            webPoint.Movie = Split(ListRes.Items(2).Tag.ToString(), "|")(1)
+            webDemo.Movie = Split(ListRes.Items(3).Tag.ToString(), "|")(1)
             webPoint.Stop()
             webDemo.Stop()
 

@@ -17,7 +17,7 @@ Module modMain
     End Class
 
     Public Function GetAppPath() As String
-        Return AppDomain.CurrentDomain.BaseDirectory
+        Return AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar
     End Function
 
     Public Sub Main(ByVal args() As String)

@@ -1,0 +1,70 @@
+Module Helpers
+    ' A fresh copy of the sample library, in the temp folder.
+    Function CopySample() As String
+        Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".solrilor")
+        IO.File.Copy(GetAppPath() & "sample.solrilor", sFile)
+        Return sFile
+    End Function
+
+    ' The main window started on sDb as Sub Main starts it. It is never closed: its FormClosed ends the process.
+    Function OpenMain(ByVal sDb As String) As frmMain
+        g_sDbLocation = sDb
+        Dim f As New frmMain
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Function OpenMain() As frmMain
+        Return OpenMain(CopySample())
+    End Function
+
+    ' Runs action; the first modal dialog it opens is handed to answer, which must close it.
+    Sub Answering(ByVal answer As Action(Of Form), ByVal action As Action)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim dlg As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                               If dlg Is Nothing Then Return
+                               t.Stop()
+                               answer(dlg)
+                           End Sub
+        t.Start()
+        action()
+        t.Stop()
+    End Sub
+
+    ' Runs action and returns the text of the frmDemo message it shows.
+    Function DemoMessage(ByVal action As Action) As String
+        Dim sMessage As String = Nothing
+        Answering(Sub(d)
+                      sMessage = CType(d, frmDemo).lblMessage.Text
+                      d.Close()
+                  End Sub, action)
+        Return sMessage
+    End Function
+
+    Function FindNode(ByVal nodes As TreeNodeCollection, ByVal sName As String) As TreeNode
+        For Each tn As TreeNode In nodes
+            If tn.Text = sName Then Return tn
+            Dim found As TreeNode = FindNode(tn.Nodes, sName)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    ' Selects the outline node named sName, as a click on it does.
+    Function SelectTask(ByVal f As frmMain, ByVal sName As String) As TreeNode
+        Dim tn As TreeNode = FindNode(f.oTv.Nodes, sName)
+        f.oTv.SelectedNode = tn
+        Application.DoEvents()
+        Return tn
+    End Function
+
+    ' The value of sSql's first column in the library that is loaded now.
+    Function Scalar(ByVal sSql As String) As String
+        Dim dr = CDataSvcs.GetReader(sSql)
+        Dim s As String = If(dr.Read(), dr(0).ToString(), Nothing)
+        dr.Close()
+        Return s
+    End Function
+End Module
