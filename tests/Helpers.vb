@@ -33,11 +33,15 @@ Module Helpers
         t.Stop()
     End Sub
 
-    ' Runs action and returns the text of the frmDemo message it shows.
-    Function DemoMessage(ByVal action As Action) As String
+    ' Runs action and returns the text of the message it shows, in a frmDemo or a message box.
+    Function ShownMessage(ByVal action As Action) As String
         Dim sMessage As String = Nothing
         Answering(Sub(d)
-                      sMessage = CType(d, frmDemo).lblMessage.Text
+                      If TypeOf d Is frmDemo Then
+                          sMessage = CType(d, frmDemo).lblMessage.Text
+                      Else
+                          sMessage = d.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(d)
+                      End If
                       d.Close()
                   End Sub, action)
         Return sMessage
@@ -60,11 +64,39 @@ Module Helpers
         Return tn
     End Function
 
-    ' The value of sSql's first column in the library that is loaded now.
+    ' The value of column n of sSql in the library that is loaded now.
     Function Scalar(ByVal sSql As String) As String
         Dim dr = CDataSvcs.GetReader(sSql)
-        Dim s As String = If(dr.Read(), dr(0).ToString(), Nothing)
+        Dim s As String = If(dr.Read(), dr("n").ToString(), Nothing)
         dr.Close()
         Return s
+    End Function
+End Module
+
+Module Handlers
+    ' Runs a form's event handler as its control's event does; the hidden ones cannot be clicked.
+    Sub RunHandler(ByVal f As Form, ByVal sName As String)
+        f.GetType().GetMethod(sName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(f, {f, EventArgs.Empty})
+    End Sub
+
+    ' Answers a dialog: its first text box gets sText, then the button that gives result is clicked.
+    Function Reply(ByVal sText As String, ByVal result As DialogResult) As Action(Of Form)
+        Return Sub(d)
+                   Dim controls As List(Of Control) = AllControls(d)
+                   Dim txt As TextBox = controls.OfType(Of TextBox)().FirstOrDefault()
+                   If sText IsNot Nothing Then txt.Text = sText
+                   Dim btn As Button = controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = result)
+                   If btn Is Nothing AndAlso result = DialogResult.OK Then btn = CType(d.AcceptButton, Button)
+                   If btn Is Nothing Then d.DialogResult = result Else btn.PerformClick()
+               End Sub
+    End Function
+
+    Function AllControls(ByVal parent As Control) As List(Of Control)
+        Dim list As New List(Of Control)
+        For Each c As Control In parent.Controls
+            list.Add(c)
+            list.AddRange(AllControls(c))
+        Next
+        Return list
     End Function
 End Module

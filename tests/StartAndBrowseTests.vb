@@ -11,14 +11,14 @@ Public Class StartAndBrowseTests
     <Fact>
     Public Sub StartOnAMissingLibraryTellsTheUser()
         Dim f As frmMain = Nothing
-        Dim sMessage As String = DemoMessage(Sub() f = OpenMain("/nonexistent/course.solrilor"))
+        Dim sMessage As String = ShownMessage(Sub() f = OpenMain("/nonexistent/course.solrilor"))
         Assert.Contains("不存在", sMessage)
         Assert.Equal(0, f.oTv.Nodes.Count)
     End Sub
 
     <Fact>
     Public Sub FirstStartAsksForALibrary()
-        Dim sMessage As String = DemoMessage(Sub() OpenMain(""))
+        Dim sMessage As String = ShownMessage(Sub() OpenMain(""))
         Assert.Contains("第一次使用", sMessage)
     End Sub
 
