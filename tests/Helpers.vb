@@ -19,14 +19,16 @@ Module Helpers
         Return OpenMain(CopySample())
     End Function
 
-    ' Runs action; the first modal dialog it opens is handed to answer, which must close it.
-    Sub Answering(ByVal answer As Action(Of Form), ByVal action As Action)
+    ' Runs action; the modal dialogs it opens are handed in turn to answers, each of which must close its dialog.
+    Sub Answering(ByVal action As Action, ByVal ParamArray answers() As Action(Of Form))
+        Dim answered As New List(Of Form)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
-                               Dim dlg As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                               Dim dlg As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso Not answered.Contains(x))
                                If dlg Is Nothing Then Return
-                               t.Stop()
-                               answer(dlg)
+                               answered.Add(dlg)
+                               If answered.Count = answers.Length Then t.Stop()
+                               answers(answered.Count - 1)(dlg)
                            End Sub
         t.Start()
         action()
@@ -36,15 +38,20 @@ Module Helpers
     ' Runs action and returns the text of the message it shows, in a frmDemo or a message box.
     Function ShownMessage(ByVal action As Action) As String
         Dim sMessage As String = Nothing
-        Answering(Sub(d)
+        Answering(action, MessageReader(Sub(s) sMessage = s))
+        Return sMessage
+    End Function
+
+    ' An answer that hands the dialog's message to keep and closes it.
+    Function MessageReader(ByVal keep As Action(Of String)) As Action(Of Form)
+        Return Sub(d)
                       If TypeOf d Is frmDemo Then
-                          sMessage = CType(d, frmDemo).lblMessage.Text
+                          keep(CType(d, frmDemo).lblMessage.Text)
                       Else
-                          sMessage = d.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(d)
+                          keep(d.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(d))
                       End If
                       d.Close()
-                  End Sub, action)
-        Return sMessage
+                  End Sub
     End Function
 
     Function FindNode(ByVal nodes As TreeNodeCollection, ByVal sName As String) As TreeNode
