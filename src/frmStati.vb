@@ -1,5 +1,5 @@
 Imports System.Data.OleDb
-' The source analysis: for each task with a saved note, the lines and characters of its text.
+' The source analysis: for each task with a saved note, the lines of its text and their characters.
 Public Class frmStati
     Inherits Form
     Friend WithEvents lvStati As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True}
@@ -16,9 +16,10 @@ Public Class frmStati
         Dim dr As OleDbDataReader = CDataSvcs.GetReader("SELECT sName, mTemp FROM [CourseX] WHERE mTemp <> '' ORDER BY uid;")
         While dr.Read
             rtf.Rtf = dr("mTemp").ToString
+            Dim sText As String = rtf.Text.TrimEnd(ControlChars.Lf)
             Dim item As ListViewItem = lvStati.Items.Add(dr("sName").ToString)
-            item.SubItems.Add(rtf.Lines.Length.ToString)
-            item.SubItems.Add(rtf.TextLength.ToString)
+            item.SubItems.Add(If(sText = "", 0, sText.Split(ControlChars.Lf).Length).ToString)
+            item.SubItems.Add(sText.Replace(ControlChars.Lf, "").Length.ToString)
         End While
         dr.Close()
     End Sub
