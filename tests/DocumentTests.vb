@@ -8,12 +8,7 @@ Public Class DocumentTests
     <Fact>
     Public Sub CourseMaterialListsTheOutlineWithItsResourcesAndIsSaved()
         Dim f As frmMain = OpenMain()
-        Dim sText As String = Nothing
-        Answering(Sub() f.btnMater.PerformClick(),
-                  Sub(d)
-                      sText = CType(d, Form1).txtMater.Text
-                      d.Close()
-                  End Sub)
+        Dim sText As String = CType(DialogOf(Sub() f.btnMater.PerformClick()), Form1).txtMater.Text
         Dim lines As String() = sText.Split(New String() {Environment.NewLine}, StringSplitOptions.RemoveEmptyEntries)
         Assert.Equal(22, lines.Length)
         Assert.Equal("1 Java 入门", lines(0))
@@ -37,21 +32,11 @@ Public Class DocumentTests
 
     ' The report and the analysis as frmMain's buttons open them.
     Private Function OpenReport(ByVal f As frmMain) As frmReport
-        Dim shown As frmReport = Nothing
-        Answering(Sub() RunHandler(f, "btnDoc_Click"), Sub(d)
-                                                          shown = d
-                                                          d.Close()
-                                                      End Sub)
-        Return shown
+        Return DialogOf(Sub() RunHandler(f, "btnDoc_Click"))
     End Function
 
     Private Function OpenAnalysis(ByVal f As frmMain) As frmStati
-        Dim shown As frmStati = Nothing
-        Answering(Sub() RunHandler(f, "btnStati_Click"), Sub(d)
-                                                            shown = d
-                                                            d.Close()
-                                                        End Sub)
-        Return shown
+        Return DialogOf(Sub() RunHandler(f, "btnStati_Click"))
     End Function
 
     <Fact>

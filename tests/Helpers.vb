@@ -35,6 +35,16 @@ Module Helpers
         t.Stop()
     End Sub
 
+    ' Runs action and returns the dialog it opened, closed.
+    Function DialogOf(ByVal action As Action) As Form
+        Dim shown As Form = Nothing
+        Answering(action, Sub(d)
+                              shown = d
+                              d.Close()
+                          End Sub)
+        Return shown
+    End Function
+
     ' Runs action and returns the text of the message it shows, in a frmDemo or a message box.
     Function ShownMessage(ByVal action As Action) As String
         Dim sMessage As String = Nothing

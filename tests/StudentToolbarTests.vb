@@ -80,13 +80,7 @@ Public Class StudentToolbarTests
     <Fact>
     Public Sub PersonalInformationShowsTheStudent()
         Dim f As frmMain = OpenMain()
-        Dim sName As String = Nothing
-        Answering(Sub() RunHandler(f, "btnInfo_Click"),
-                  Sub(d)
-                      sName = CType(d, studentdetail).lblName.Text
-                      d.Close()
-                  End Sub)
-        Assert.Equal("张三", sName)
+        Assert.Equal("张三", CType(DialogOf(Sub() RunHandler(f, "btnInfo_Click")), studentdetail).lblName.Text)
     End Sub
 
     <Fact>
@@ -110,26 +104,16 @@ Public Class StudentToolbarTests
         Assert.Equal("参考资料", f.ListRes.Items(4).Text)
         Assert.Equal("1", Scalar("SELECT COUNT(*) AS n FROM [ResourceX] WHERE sResourceName = '参考资料';"))
 
-        Dim sDocument As String = Nothing
-        Answering(Sub() RunHandler(f, "ListRes_DoubleClick"),
-                  Sub(d)
-                      sDocument = CType(d, frmView).rtfc
-                      d.Close()
-                  End Sub)
-        Assert.Equal(GetAppPath() & "data/1-1/tech.html", sDocument)
+        Dim view As frmView = DialogOf(Sub() RunHandler(f, "ListRes_DoubleClick"))
+        Assert.Equal(GetAppPath() & "data/1-1/tech.html", view.rtfc)
 
         RunHandler(f, "btnDel_Click")
         Assert.Equal(4, f.ListRes.Items.Count)
 
         f.ListRes.Items(2).Selected = True
         RunHandler(f, "ListRes_Click")
-        Dim movie As AxShockwaveFlashObjects.AxShockwaveFlash = Nothing
-        Answering(Sub() RunHandler(f, "ListRes_DoubleClick"),
-                  Sub(d)
-                      movie = CType(d, frmMedia).AxShockwaveFlash1
-                      d.Close()
-                  End Sub)
-        Assert.Equal(GetAppPath() & "data/1-1/point.swf", movie.Movie)
-        Assert.True(movie.Playing)
+        Dim media As frmMedia = DialogOf(Sub() RunHandler(f, "ListRes_DoubleClick"))
+        Assert.Equal(GetAppPath() & "data/1-1/point.swf", media.AxShockwaveFlash1.Movie)
+        Assert.True(media.AxShockwaveFlash1.Playing)
     End Sub
 End Class
