@@ -6,10 +6,14 @@ Module Helpers
         Return sFile
     End Function
 
+    ' Every form a test opens stays referenced: Mono's WebBrowser, finalized, stops every other one not yet used.
+    Private ReadOnly Kept As New List(Of Form)
+
     ' The main window started on sDb as Sub Main starts it. It is never closed: its FormClosed ends the process.
     Function OpenMain(ByVal sDb As String) As frmMain
         g_sDbLocation = sDb
         Dim f As New frmMain
+        Kept.Add(f)
         f.Show()
         Application.DoEvents()
         Return f
@@ -21,18 +25,28 @@ Module Helpers
 
     ' Runs action; the modal dialogs it opens are handed in turn to answers, each of which must close its dialog.
     Sub Answering(ByVal action As Action, ByVal ParamArray answers() As Action(Of Form))
-        Dim answered As New List(Of Form)
+        Dim answered As New List(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim iAnswer As Integer = 0
+        Dim failure As Exception = Nothing
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                Dim dlg As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso Not answered.Contains(x))
                                If dlg Is Nothing Then Return
                                answered.Add(dlg)
-                               If answered.Count = answers.Length Then t.Stop()
-                               answers(answered.Count - 1)(dlg)
+                               Kept.Add(dlg)
+                               iAnswer += 1
+                               If iAnswer = answers.Length Then t.Stop()
+                               Try
+                                   answers(iAnswer - 1)(dlg)
+                               Catch ex As Exception
+                                   failure = New Exception("answering " & dlg.GetType().Name, ex)
+                                   dlg.Close()
+                               End Try
                            End Sub
         t.Start()
         action()
         t.Stop()
+        If failure IsNot Nothing Then Throw failure
     End Sub
 
     ' Runs action and returns the dialog it opened, closed.
