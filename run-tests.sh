@@ -8,6 +8,6 @@ apt-get install -y -qq mono-runtime mono-devel libmono-system-windows-forms4.0-c
     libmono-system-xml-linq4.0-cil libgdiplus sqlite3 xvfb xauth >/dev/null
 dotnet build tests -nologo -v q
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
-xvfb-run -a mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+timeout 1200 xvfb-run -a mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
     tests/bin/Debug/net48/Solution.Tests.dll -noshadow -parallel none | tee /tmp/solution-tests.log
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/echo "$((\1-\2-\3-\4)) passed, $((\2+\3)) failed, \4 skipped"/p' /tmp/solution-tests.log | sh
