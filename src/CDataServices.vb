@@ -17,10 +17,12 @@ Public Class CDataServices
         Return New OleDbCommand(sSql, m_cn).ExecuteNonQuery()
     End Function
 
-    ' Binds sValue to the one ? in sSql.
-    Public Sub UpdateRecord(ByVal sSql As String, ByVal sValue As String)
+    ' Binds values, in order, to the ? marks in sSql.
+    Public Sub UpdateRecord(ByVal sSql As String, ByVal ParamArray values() As Object)
         Dim cmd As New OleDbCommand(sSql, m_cn)
-        cmd.Parameters.AddWithValue("@Value", sValue)
+        For Each value As Object In values
+            cmd.Parameters.AddWithValue("?", value)
+        Next
         cmd.ExecuteNonQuery()
     End Sub
 

@@ -40,8 +40,8 @@ Public Class CTreeView
             DeleteRows(child)
         Next
         If Not tn.Tag Is Nothing Then
-            Execute("DELETE FROM [ResourceX] WHERE uid = ?;", tn.Tag)
-            Execute("DELETE FROM [CourseX] WHERE uid = ?;", tn.Tag)
+            CDataSvcs.UpdateRecord("DELETE FROM [ResourceX] WHERE uid = ?;", tn.Tag)
+            CDataSvcs.UpdateRecord("DELETE FROM [CourseX] WHERE uid = ?;", tn.Tag)
         End If
     End Sub
 
@@ -62,21 +62,13 @@ Public Class CTreeView
 
     Private Sub SaveNode(ByVal tn As TreeNode, ByVal sParentID As String)
         If tn.Tag Is Nothing Then
-            Execute("INSERT INTO [CourseX] (sName, iParentID) VALUES (?, ?);", tn.Text, sParentID)
+            CDataSvcs.UpdateRecord("INSERT INTO [CourseX] (sName, iParentID) VALUES (?, ?);", tn.Text, sParentID)
             tn.Tag = New OleDbCommand("SELECT MAX(uid) FROM [CourseX];", m_cn).ExecuteScalar().ToString
         Else
-            Execute("UPDATE [CourseX] SET sName = ?, iParentID = ? WHERE uid = ?;", tn.Text, sParentID, tn.Tag)
+            CDataSvcs.UpdateRecord("UPDATE [CourseX] SET sName = ?, iParentID = ? WHERE uid = ?;", tn.Text, sParentID, tn.Tag)
         End If
         For Each child As TreeNode In tn.Nodes
             SaveNode(child, tn.Tag)
         Next
-    End Sub
-
-    Private Sub Execute(ByVal sSql As String, ByVal ParamArray values() As Object)
-        Dim cmd As New OleDbCommand(sSql, m_cn)
-        For Each value As Object In values
-            cmd.Parameters.AddWithValue("?", value)
-        Next
-        cmd.ExecuteNonQuery()
     End Sub
 End Class
