@@ -98,13 +98,14 @@ Public Class frmMain
     End Sub
 
     Public Sub ShowRecord(ByVal iUID As String)
+        Dim dr As OleDbDataReader = Nothing
         Try
             If g_bState_NodeAdd = True Then
                 Dim d As New frmDemo("请先保存大纲内容！")
                 d.ShowDialog()
                 Return
             End If
-            If oTv.SelectedNode.FirstNode Is Nothing Then
+            If oTv.SelectedNode Is Nothing OrElse oTv.SelectedNode.FirstNode Is Nothing Then
                 btnNote.Enabled = True
                 btnSave.Enabled = True
             Else
@@ -112,7 +113,6 @@ Public Class frmMain
                 btnSave.Enabled = False
             End If
 
-            Dim dr As OleDbDataReader
             dr = CDataSvcs.GetReader("SELECT * FROM [CourseX] WHERE uid = " & iUID & ";")
 
             WBLink.Navigate(New Uri(GetAppPath() & "info.mht"))
@@ -139,9 +139,11 @@ Public Class frmMain
                 txtImg.Text = "0"
 
             End While
-            dr.Close()
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, g_myAppConsts.MsgCaption)
+        Finally
+            If Not dr Is Nothing Then dr.Close()
         End Try
     End Sub
 
@@ -152,9 +154,9 @@ Public Class frmMain
 
         ListRes.Items.Clear()
 
+        Dim dr As OleDbDataReader = Nothing
         Try
 
-            Dim dr As OleDbDataReader
             dr = CDataSvcs.GetReader("select rid, sResourceName, sLink, nImage from [ResourceX] where uid = " & uid)
             While dr.Read
 
@@ -170,7 +172,6 @@ Public Class frmMain
                 item = ListRes.Items.Add(s, img)
                 item.Tag = dr("rid").ToString & "|" & ss & "|" & img
             End While
-            dr.Close()
 
             WBLink.Navigate(New Uri(Split(ListRes.Items(0).Tag.ToString(), "|")(1)))
             WebLab.Navigate(New Uri(Split(ListRes.Items(1).Tag.ToString(), "|")(1)))
@@ -181,6 +182,8 @@ Public Class frmMain
 
         Catch ex As Exception
 
+        Finally
+            If Not dr Is Nothing Then dr.Close()
         End Try
 
     End Sub
@@ -388,7 +391,10 @@ Public Class frmMain
 
         Try
             If g_oTv.GetNodeCount(False) > 0 Then
-                tn = g_oTv.Nodes(g_oTv.SelectedNode.Index)
+                tn = g_oTv.SelectedNode
+                While Not tn.Parent Is Nothing
+                    tn = tn.Parent
+                End While
             End If
             CTree.SaveNodeCollection(tn)
             g_bState_NodesDirty = False

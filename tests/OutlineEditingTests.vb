@@ -51,6 +51,13 @@ Public Class OutlineEditingTests
         f.btnReload.PerformClick()
         Assert.Equal("1 Java 基础", f.oTv.Nodes(0).Text)
         Assert.Equal(2, f.oTv.Nodes(0).Nodes.Count)
+
+        ' Saved with a task selected, its chapter is written.
+        SelectTask(f, "1.2 变量与运算")
+        Answering(Sub() RunHandler(f, "MenuRename_Click"), Reply("1.2 变量", DialogResult.OK))
+        RunHandler(f, "MenuSave_Click")
+        f.btnReload.PerformClick()
+        Assert.NotNull(FindNode(f.oTv.Nodes(0).Nodes, "1.2 变量"))
     End Sub
 
     ' Drops source onto target as the tree's DragDrop event does.

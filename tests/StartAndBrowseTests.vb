@@ -6,6 +6,7 @@ Public Class StartAndBrowseTests
         Assert.Equal(New String() {"1 Java 入门", "2 流程控制"}, f.oTv.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray())
         Assert.Equal(2, f.oTv.Nodes(0).Nodes.Count)
         Assert.Equal("张三", f.lblName.Text)
+        Assert.Equal("1 Java 入门", f.labTaskName.Text)
     End Sub
 
     <Fact>
@@ -34,6 +35,9 @@ Public Class StartAndBrowseTests
         Assert.Equal(sData & "/1-1/point.swf", f.webPoint.Movie)
         Assert.Equal(sData & "/1-1/demo.swf", f.webDemo.Movie)
         Assert.Same(f.FaTabStripItem1, f.FaTabStrip1.SelectedItem)
+
+        CDataSvcs.ExecuteNonQuery("UPDATE [CourseX] SET mTaskResult = '' WHERE uid = 3;")
+        Assert.NotNull(ShownMessage(Sub() SelectTask(f, "1.2 变量与运算")))
     End Sub
 
     <Fact>
