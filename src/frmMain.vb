@@ -497,6 +497,7 @@ Public Class frmMain
                 CDataSvcs.ExecuteNonQuery(sRes)
                 fillListRes(Label1.Text)
             End If
+            dr.Close()
 
         Catch ex As Exception
         End Try
@@ -530,7 +531,7 @@ Public Class frmMain
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, g_myAppConsts.MsgCaption)
         End Try
     End Sub
 
@@ -639,7 +640,7 @@ Public Class frmMain
                 CDataSvcs.UpdatePassword(sRes)
 
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Critical, g_myAppConsts.MsgCaption)
             End Try
         End If
     End Sub
@@ -661,7 +662,7 @@ Public Class frmMain
                     Dim dm As New frmDemo("成功导出阶段工作成果文件，请到目录：【" & fld.SelectedPath & " 】中查看任务书文件，并提交给老师审核。")
                     dm.ShowDialog()
                 Catch ex As Exception
-
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, g_myAppConsts.MsgCaption)
                 End Try
             End If
         End If
