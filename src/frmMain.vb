@@ -441,14 +441,14 @@ Public Class frmMain
         sSql &= ",mTaskResult = '" & txtTaskUrl.Text.Replace("'", "''") & "'"
         sSql &= ",bRecordRead=1"
         sSql &= ",mTemp = ? "
-        sSql &= " WHERE uid = " & Label1.Text.ToString() & ";"
+        sSql &= " WHERE uid = " & Label1.Text & ";"
 
 
         oTv.SelectedNode.ForeColor = Color.Red
         Me.Cursor = Cursors.WaitCursor
 
         Try
-            CDataSvcs.UpdateRecord(sSql, rtfTemp.ToString())
+            CDataSvcs.UpdateRecord(sSql, rtfTemp)
             System.Threading.Thread.Sleep(1)
         Catch ex As Exception
             Dim d As New frmDemo("内存过低，或者内容太多，请重新保存内容！")
@@ -469,7 +469,7 @@ Public Class frmMain
         d.Label1.Text = labTaskName.Text
         d.ShowDialog()
         If d.DialogResult = Windows.Forms.DialogResult.OK Then
-            Me.rtfTemp = d.rtfTemp.RichTextBox.Rtf.ToString()
+            Me.rtfTemp = d.rtfTemp.RichTextBox.Rtf
             SaveContent()
         End If
     End Sub
@@ -600,7 +600,7 @@ Public Class frmMain
     Private Sub btnBrw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrw.Click
         If dlgBrw.ShowDialog = Windows.Forms.DialogResult.OK Then
             If Not dlgBrw.FileName = "" Then
-                txtTaskUrl.Text = System.IO.Path.GetFileName(dlgBrw.FileName).ToString
+                txtTaskUrl.Text = System.IO.Path.GetFileName(dlgBrw.FileName)
             End If
 
         End If
