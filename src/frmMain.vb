@@ -192,8 +192,6 @@ Public Class frmMain
         Try
             Dim mymovie As Uri
             mymovie = New Uri(sl)
-            Dim sss As String
-            sss = mymovie.ToString()
 
         Catch ex As Exception
 
@@ -646,19 +644,14 @@ Public Class frmMain
     End Sub
 
     Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
-        Dim sFiledir As String
         Dim sFile As String
-
-        Dim iErr As Integer
-        sFiledir = g_sDbLocation
-        iErr = 0
 
         fld.Description = "请选择保存作业的文件夹，本次作业将保存到该文件夹中。"
         If fld.ShowDialog = Windows.Forms.DialogResult.OK Then
             If Not fld.SelectedPath = "" Then
                 Try
                     sFile = fld.SelectedPath & "\" & g_sUserName & "_" & Date.Today.ToString("yyMMdd") & "_" & System.IO.Path.GetFileName(g_sDbLocation)
-                    System.IO.File.Copy(sFiledir, sFile, True)
+                    System.IO.File.Copy(g_sDbLocation, sFile, True)
                     Dim dm As New frmDemo("成功导出阶段工作成果文件，请到目录：【" & fld.SelectedPath & " 】中查看任务书文件，并提交给老师审核。")
                     dm.ShowDialog()
                 Catch ex As Exception
